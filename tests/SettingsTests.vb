@@ -13,4 +13,13 @@ Public Class SettingsTests
         My.MyApplication.Main({})
         Assert.Equal(value, New My.MySettings().StartWithWindows)
     End Sub
+
+    <Fact>
+    Public Sub SaveKeepsUntouchedSettingsAtTheirDefaults()
+        My.Settings.HotkeyChar = "K"
+        My.Settings.Save()
+        Dim fresh As New My.MySettings()
+        Assert.Equal("K", fresh.HotkeyChar)
+        Assert.Equal("Alt", fresh.HotKeyControl)
+    End Sub
 End Class
